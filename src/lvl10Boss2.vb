@@ -733,7 +733,7 @@ Public Class lvl10Boss2
 
         ' Characters 4 and 5 of the form name give the level number, so "lvl10Boss2" yields "10"
         ' and update receives 11. Renaming the form changes the level passed on.
-        update(CType(Mid(Me.Name, 4, 2), Double) + 1)
+        mdlLevel.update(CType(Mid(Me.Name, 4, 2), Double) + 1)
 
     End Sub
 

@@ -832,7 +832,7 @@ Public Class lvl25Boss5
         Me.Hide()
         frmMessage6.Show() 'win form
         'update level
-        update(Mid(Me.Name, 4, 2) + 1)
+        mdlLevel.update(Mid(Me.Name, 4, 2) + 1)
     End Sub
     'ability change
     Private Sub timChangeAbillity_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timChangeAbillity.Tick

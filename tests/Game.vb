@@ -1,0 +1,50 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: the game's settings, answering its message boxes, and running a timer's
+''' handler as the timer would.
+''' </summary>
+Module Game
+    Public ReadOnly Property Settings As gravityBanana.My.MySettings
+        Get
+            Return gravityBanana.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>Settings back at their defaults, help boxes off, every open form closed.</summary>
+    Public Sub Fresh()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Settings.Reset()
+        Settings.helpBoxes = False
+    End Sub
+
+    ''' <summary>
+    ''' Runs action; every message box it opens is answered with reply. Returns how many there were.
+    ''' </summary>
+    Public Function Answering(reply As DialogResult, action As Action) As Integer
+        Dim count As Integer = 0
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") Then
+                                       count += 1
+                                       f.DialogResult = reply
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+        Return count
+    End Function
+
+    ''' <summary>Calls a form's private handler by name, as its control or timer would.</summary>
+    Public Sub Raise(target As Object, handler As String)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, New Object() {target, EventArgs.Empty})
+    End Sub
+End Module
