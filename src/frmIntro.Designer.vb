@@ -44,11 +44,11 @@ Partial Class frmIntro
         Me.lblIntro.Name = "lblIntro"
         Me.lblIntro.Size = New System.Drawing.Size(278, 222)
         Me.lblIntro.TabIndex = 1
-        Me.lblIntro.Text = "The pickles are everywhere, and only one banana can stop them: the gravity banana. It c" & _
-    "an change gravity and walk on the floor or on the ceiling, and it throws peppers at the pic" & _
-    "kles. A pickle's touch is deadly, and so are the spikes." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
-    "Get to the portal to end a level. Every fifth level a boss waits, and on the map yo" & _
-    "u will find minigames to play alone or with a friend."
+        Me.lblIntro.Text = "You are the gravity banana. You can change gravity to walk on the floor or on th" & _
+    "e ceiling, and you throw peppers at the pickles. A pickle's touch is deadly, and s" & _
+    "o are the spikes." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
+    "Get to the portal to end a level. Every fifth level has a boss, and the map also " & _
+    "opens minigames to play alone or with a friend."
         '
         'btnBack
         '

@@ -11,6 +11,13 @@ Module Game
         End Get
     End Property
 
+    ''' <summary>The game's default form instances, as its own code names them (fMap, lvl1, ...).</summary>
+    Public ReadOnly Property Forms As gravityBanana.My.MyProject.MyForms
+        Get
+            Return gravityBanana.My.MyProject.Forms
+        End Get
+    End Property
+
     ''' <summary>Settings back at their defaults, help boxes off, every open form closed.</summary>
     Public Sub Fresh()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -45,6 +52,17 @@ Module Game
 
     ''' <summary>Calls a form's private handler by name, as its control or timer would.</summary>
     Public Sub Raise(target As Object, handler As String)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, New Object() {target, EventArgs.Empty})
+        Dim t As Type = target.GetType()
+        Do While t.GetMethod(handler, Flags) Is Nothing
+            t = t.BaseType
+        Loop
+        t.GetMethod(handler, Flags).Invoke(target, New Object() {target, EventArgs.Empty})
     End Sub
+
+    ''' <summary>Sets a form's private field, for a state that play would take long to reach.</summary>
+    Public Sub SetField(target As Object, field As String, value As Object)
+        target.GetType().GetField(field, Flags).SetValue(target, value)
+    End Sub
+
+    Private Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.DeclaredOnly
 End Module
