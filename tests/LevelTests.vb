@@ -1,0 +1,105 @@
+''' <summary>
+''' Dying in a level and firing seeds.
+''' </summary>
+Public Class LevelTests
+    Private Shared ReadOnly Property Forms As gravityBanana.My.MyProject.MyForms
+        Get
+            Return gravityBanana.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Sub Key(form As Form, handler As String, key As Keys)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, New Object() {form, New KeyEventArgs(key)})
+    End Sub
+
+    <Fact>
+    Public Sub WalkingIntoTheSpikePausesAndTimDieRespawnsAtTheStart()
+        Fresh()
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btn1_Click")
+        Dim lvl = Forms.lvl1
+        Raise(lvl, "lblStart_Click")
+        Key(lvl, "Form1_KeyDown", Keys.Right)
+        For i As Integer = 1 To 100
+            If Not lvl.timGame.Enabled Then Exit For
+            Raise(lvl, "timGame_Tick")
+        Next
+        Assert.True(lvl.picBanana.Bounds.IntersectsWith(lvl.picSpike1.Bounds))
+        Assert.False(lvl.timGame.Enabled)
+        Assert.True(lvl.timDie.Enabled)
+
+        Raise(lvl, "timDie_Tick")
+        Assert.Equal(New Point(12, 295), lvl.picBanana.Location)
+        Assert.False(lvl.timDie.Enabled)
+        Assert.True(lvl.timGame.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AnAppleKillsLikeTheSpikeAndTimDiePutsTheEnemiesBack()
+        Fresh()
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btn4_Click")
+        Dim lvl = Forms.lvl4
+        Raise(lvl, "lblStart_Click")
+        Raise(lvl, "timEnemyShoot_Tick")
+        Raise(lvl, "timEnemyShooting_Tick")
+        Dim enemy2Start = lvl.picEnemy2.Location
+        ' The apple flies left along the floor into the banana standing at the start.
+        For i As Integer = 1 To 100
+            If Not lvl.timGame.Enabled Then Exit For
+            Raise(lvl, "timGame_Tick")
+        Next
+        Assert.False(lvl.timGame.Enabled)
+        Assert.True(lvl.timDie.Enabled)
+        Assert.False(lvl.picApple.Visible)
+        Assert.NotEqual(enemy2Start, lvl.picEnemy2.Location)
+
+        Raise(lvl, "timDie_Tick")
+        Assert.Equal(enemy2Start, lvl.picEnemy2.Location)
+        Assert.True(lvl.timGame.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ReleasingWFiresASeedFromTheBananasSideUntilNoneAreLeft()
+        Fresh()
+        Settings.seeds = 1
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btn4_Click")
+        Dim lvl = Forms.lvl4
+        Raise(lvl, "lblStart_Click")
+        Key(lvl, "Form1_KeyUp", Keys.W)
+        Assert.True(lvl.picSeed.Visible)
+        Assert.Equal(New Point(lvl.picBanana.Right - 10, lvl.picBanana.Top + 22), lvl.picSeed.Location)
+        Assert.Equal(0, Settings.seeds)
+
+        ' The seed flies into the pickle and takes it off the field.
+        For i As Integer = 1 To 100
+            If Not lvl.picSeed.Visible Then Exit For
+            Raise(lvl, "timGame_Tick")
+        Next
+        Assert.Equal(-100, lvl.picEnemy1.Top)
+
+        Key(lvl, "Form1_KeyUp", Keys.W)
+        Assert.False(lvl.picSeed.Visible)
+        Assert.Equal(0, Settings.seeds)
+    End Sub
+
+    <Fact>
+    Public Sub ASeedLeavesFromTheSideTheBananaFacesAndOnlyDuringPlay()
+        Fresh()
+        Settings.seeds = 2
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btn4_Click")
+        Dim lvl = Forms.lvl4
+        Key(lvl, "Form1_KeyUp", Keys.W)
+        Assert.False(lvl.picSeed.Visible)
+        Assert.Equal(2, Settings.seeds)
+
+        Raise(lvl, "lblStart_Click")
+        Key(lvl, "Form1_KeyDown", Keys.Left)
+        Key(lvl, "Form1_KeyUp", Keys.W)
+        Assert.True(lvl.picSeed.Visible)
+        Assert.Equal(lvl.picBanana.Left, lvl.picSeed.Left)
+        Assert.Equal(1, Settings.seeds)
+    End Sub
+End Class
