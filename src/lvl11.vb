@@ -171,10 +171,16 @@ Public Class lvl11
             End If
         End If
 
-        ' The apple flies left at 3 px per tick.
+        ' The apple flies left at 3 px per tick for 66 ticks (198 px), then is parked at Top 0.
         If enemyShoot = True Then
             picApple.Left -= 3
             enemyShotRange += 1
+            If enemyShotRange = 66 Then
+                enemyShotRange = 0
+                enemyShoot = False
+                picApple.Top = 0
+                picApple.Visible = False
+            End If
         End If
         'enemy 2 move
 
@@ -630,8 +636,7 @@ Public Class lvl11
     End Sub
 
     Private Sub timEnemyShooting_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timEnemyShooting.Tick
-        ' A new apple starts at enemy 1, 15 px below its top, and replaces any apple still in
-        ' flight.
+        ' A new apple starts at enemy 1, 15 px below its top.
         picApple.Top = picEnemy1.Top + 15
         picApple.Left = picEnemy1.Left
         picApple.Visible = True

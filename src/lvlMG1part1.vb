@@ -256,6 +256,7 @@ Public Class lvlMG1part1
                 ' uses it.
                 shotDirection = looking
                 shooting = 0
+                picShot.Top = 0
                 picShot.Visible = False
             End If
             If picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Then

@@ -367,6 +367,7 @@ Public Class lvlMG2
                 ' throw.
                 shotDirection = looking
                 shooting = 0
+                picShot.Top = 0
                 picShot.Visible = False
             End If
 
@@ -397,9 +398,7 @@ Public Class lvlMG2
                 ' until the 1500 ms timers end it.
                 timBananaThrow.Enabled = False
                 timBananaThrow2.Enabled = False
-                ' timPepperExplode and timDie2 share the 1500 ms interval and both add to
-                ' lblP1Score. timDie2 disables timPepperExplode, so whether the explosion tick
-                ' still runs depends on which of the two ticks first.
+                ' timDie2 gives player 1 the point; timPepperExplode only ends the explosion.
                 timPepperExplode.Enabled = True
                 timDie2.Enabled = True
                 timGame.Enabled = False
@@ -472,6 +471,7 @@ Public Class lvlMG2
                 shotRange2 = 0
                 shotDirection2 = looking2
                 shooting2 = 0
+                picShot2.Top = 0
                 picShot2.Visible = False
             End If
 
@@ -498,8 +498,7 @@ Public Class lvlMG2
                 End If
                 timBananaThrow.Enabled = False
                 timBananaThrow2.Enabled = False
-                ' Same pairing as above for player 2. timPepperExplode2 and timDie both run
-                ' 1500 ms and add to lblP2Score, and timDie disables timPepperExplode2.
+                ' timDie gives player 2 the point; timPepperExplode2 only ends the explosion.
                 timPepperExplode2.Enabled = True
                 timDie.Enabled = True
                 timGame.Enabled = False
@@ -683,7 +682,6 @@ Public Class lvlMG2
     Private Sub timPepperExplode_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timPepperExplode.Tick
         'here we move the pepper out so nothing can touch it
         'and play pepper explosion.
-        lblP1Score.Text += 1
         picShot.Visible = False
         picShot.Width = 10
         picShot.Top = 0
@@ -751,8 +749,8 @@ Public Class lvlMG2
         looking = 1
         picBanana.Left = 12
         picBanana.Top = 295
-        ' Stopping the explosion timer here means its tick, and its point, only happen if it
-        ' fired before this reset.
+        ' Stopping the explosion timer here means its tick only happens if it fired before this
+        ' reset.
         timPepperExplode.Enabled = False
         picBanana.Image = Global.gravityBanana.My.Resources.GBStandDownRight
         animationGravity = 1
@@ -823,7 +821,6 @@ Public Class lvlMG2
     Private Sub timPepperExplode2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timPepperExplode2.Tick
         'here we move the pepper out so nothing can touch it
         'and play pepper explosion.
-        lblP2Score.Text += 1
         picShot2.Visible = False
         picShot2.Width = 10
         picShot2.Top = 0

@@ -149,8 +149,6 @@ Public Class lvlMG4
                     End If
                 Case Keys.Space
                     ' The throw is refused while this player's shot overlaps the other player.
-                    ' This uses bounds even when picShot is hidden, so a hidden shot left where
-                    ' the partner now stands also blocks the throw.
                     If picShot.Bounds.IntersectsWith(picBanana2.Bounds) Then
 
                     Else
@@ -340,6 +338,7 @@ Public Class lvlMG4
                 ' is brought back to the current facing here.
                 shotDirection = looking
                 shooting = 0
+                picShot.Top = 0
                 picShot.Visible = False
             End If
             ' This check runs even if the range check above just ended the shot in this tick. A
@@ -408,6 +407,7 @@ Public Class lvlMG4
                 shotRange2 = 0
                 shotDirection2 = looking2
                 shooting2 = 0
+                picShot2.Top = 0
                 picShot2.Visible = False
             End If
             If picShot2.Bounds.IntersectsWith(picBoss.Bounds) Then
