@@ -2,16 +2,6 @@
 ''' The "where did you go?" and "destroy the exit" achievements.
 ''' </summary>
 Public Class AchievementTests
-    Private Shared ReadOnly Property Forms As gravityBanana.My.MyProject.MyForms
-        Get
-            Return gravityBanana.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Sub Key(form As Form, handler As String, key As Keys)
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, New Object() {form, New KeyEventArgs(key)})
-    End Sub
-
     <Fact>
     Public Sub WalkingOffTheLeftEdgePaysWhereDidYouGoOnce()
         Fresh()

@@ -5,10 +5,10 @@ Public Class DefendTests
     ''' <summary>Shows the map with level 15 reached and clicks its Defend button.</summary>
     Private Function OpenDefend() As gravityBanana.lvlMG3
         Settings.level = 15
-        gravityBanana.My.MyProject.Forms.fMap.Show()
-        Assert.True(gravityBanana.My.MyProject.Forms.fMap.btnMG3.Visible)
-        Raise(gravityBanana.My.MyProject.Forms.fMap, "btnMG3_Click")
-        Return gravityBanana.My.MyProject.Forms.lvlMG3
+        Forms.fMap.Show()
+        Assert.True(Forms.fMap.btnMG3.Visible)
+        Raise(Forms.fMap, "btnMG3_Click")
+        Return Forms.lvlMG3
     End Function
 
     Private Sub KeyDown(form As Form, key As Keys)

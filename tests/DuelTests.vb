@@ -38,9 +38,9 @@ Public Class DuelTests
     End Sub
 
     Private Function Duel() As lvlMG2
-        gravityBanana.My.MyProject.Forms.fMap.Show()
-        Raise(gravityBanana.My.MyProject.Forms.fMap, "btnMG2_Click")
-        Dim f = gravityBanana.My.MyProject.Forms.lvlMG2
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btnMG2_Click")
+        Dim f = Forms.lvlMG2
         Raise(f, "lblStart_Click")
         Return f
     End Function

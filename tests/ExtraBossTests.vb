@@ -2,16 +2,6 @@
 ''' Rewards for beating the extra bosses.
 ''' </summary>
 Public Class ExtraBossTests
-    Private Shared ReadOnly Property Forms As gravityBanana.My.MyProject.MyForms
-        Get
-            Return gravityBanana.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Sub Key(form As Form, handler As String, key As Keys)
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, New Object() {form, New KeyEventArgs(key)})
-    End Sub
-
     ''' <summary>Throws a pepper and puts it inside target, as if it had just flown there.</summary>
     Private Shared Sub ThrowInto(lvl As Form, shot As PictureBox, target As PictureBox)
         Key(lvl, "Form1_KeyDown", Keys.Space)

@@ -59,6 +59,11 @@ Module Game
         t.GetMethod(handler, Flags).Invoke(target, New Object() {target, EventArgs.Empty})
     End Sub
 
+    ''' <summary>Calls a form's private key handler by name, as a key press or release would.</summary>
+    Public Sub Key(form As Form, handler As String, key As Keys)
+        form.GetType().GetMethod(handler, Flags).Invoke(form, New Object() {form, New KeyEventArgs(key)})
+    End Sub
+
     ''' <summary>Sets a form's private field, for a state that play would take long to reach.</summary>
     Public Sub SetField(target As Object, field As String, value As Object)
         target.GetType().GetField(field, Flags).SetValue(target, value)

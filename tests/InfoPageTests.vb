@@ -3,10 +3,10 @@ Public Class InfoPageTests
     <Fact>
     Public Sub GridButtonFillsPictureNameAndDescription()
         Fresh()
-        Dim menu = gravityBanana.My.MyProject.Forms.fMenu
+        Dim menu = Forms.fMenu
         menu.Show()
         Raise(menu, "btnInfo_Click")
-        Dim info = gravityBanana.My.MyProject.Forms.infoPage
+        Dim info = Forms.infoPage
         For Each b As Control In info.tbpPickles.Controls.Cast(Of Control)().Concat(info.tbpObjects.Controls.Cast(Of Control)())
             Dim image = info.picPicture.Image, name = info.lblName.Text, description = info.lblDescription.Text
             Raise(info, b.Name & "_Click")

@@ -3,9 +3,9 @@ Public Class Level11Tests
     <Fact>
     Public Sub BananaAtStartSurvivesAnAppleThrow()
         Fresh()
-        gravityBanana.My.MyProject.Forms.fMap.Show()
-        Raise(gravityBanana.My.MyProject.Forms.fMap, "btn11_Click")
-        Dim f = gravityBanana.My.MyProject.Forms.lvl11
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btn11_Click")
+        Dim f = Forms.lvl11
         Raise(f, "lblStart_Click")
         Raise(f, "timEnemyShoot_Tick")
         Raise(f, "timEnemyShooting_Tick")

@@ -2,16 +2,6 @@
 ''' Dying in a level and firing seeds.
 ''' </summary>
 Public Class LevelTests
-    Private Shared ReadOnly Property Forms As gravityBanana.My.MyProject.MyForms
-        Get
-            Return gravityBanana.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Sub Key(form As Form, handler As String, key As Keys)
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, New Object() {form, New KeyEventArgs(key)})
-    End Sub
-
     <Fact>
     Public Sub WalkingIntoTheSpikePausesAndTimDieRespawnsAtTheStart()
         Fresh()

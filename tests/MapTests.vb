@@ -1,7 +1,7 @@
 ''' <summary>The map shows the buttons the stored level has unlocked.</summary>
 Public Class MapTests
     Private Shared Function Map() As fMap
-        Return gravityBanana.My.MyProject.Forms.fMap
+        Return Forms.fMap
     End Function
 
     <Fact>

@@ -1,7 +1,7 @@
 ''' <summary>The menu's options (music, auto mute, help boxes) and its reset.</summary>
 Public Class MenuTests
     Private Shared Function Menu() As fMenu
-        Return gravityBanana.My.MyProject.Forms.fMenu
+        Return Forms.fMenu
     End Function
 
     Private Shared Function Music(menu As fMenu) As Boolean

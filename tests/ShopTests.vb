@@ -3,10 +3,10 @@ Public Class ShopTests
     ''' <summary>Opens the shop from the menu, as its upgrade button does.</summary>
     Private Shared Function OpenShop(points As Integer) As upgradeShop
         Settings.points = points
-        Dim menu = gravityBanana.My.MyProject.Forms.fMenu
+        Dim menu = Forms.fMenu
         menu.Show()
         Raise(menu, "btnUpgrade_Click")
-        Return gravityBanana.My.MyProject.Forms.upgradeShop
+        Return Forms.upgradeShop
     End Function
 
     <Fact>
@@ -73,6 +73,6 @@ Public Class ShopTests
         Dim shop = OpenShop(0)
         Raise(shop, "btnBack_Click")
         Assert.False(shop.Visible)
-        Assert.True(gravityBanana.My.MyProject.Forms.fMenu.Visible)
+        Assert.True(Forms.fMenu.Visible)
     End Sub
 End Class

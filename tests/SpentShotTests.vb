@@ -5,9 +5,9 @@ Public Class SpentShotTests
         Fresh()
         Settings.speed = 0
         Settings.range = 30
-        gravityBanana.My.MyProject.Forms.fMap.Show()
-        Raise(gravityBanana.My.MyProject.Forms.fMap, "btnMG1_Click")
-        Dim f = gravityBanana.My.MyProject.Forms.lvlMG1part1
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btnMG1_Click")
+        Dim f = Forms.lvlMG1part1
         Raise(f, "lblStart_Click")
         Key(f, Keys.Up)
         Tick(f, f.timGame, 50)
@@ -23,9 +23,9 @@ Public Class SpentShotTests
     <Fact>
     Public Sub CoOpPlayersThrowWhileThePartnerStandsOnTheSpentShot()
         Fresh()
-        gravityBanana.My.MyProject.Forms.fMap.Show()
-        Raise(gravityBanana.My.MyProject.Forms.fMap, "btnCoOp_Click")
-        Dim f = gravityBanana.My.MyProject.Forms.lvlMG4
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btnCoOp_Click")
+        Dim f = Forms.lvlMG4
         Raise(f, "lblStart_Click")
         Key(f, Keys.Space)
         Key(f, Keys.Q)
