@@ -11,17 +11,13 @@ Public Class DefendTests
         Return Forms.lvlMG3
     End Function
 
-    Private Sub KeyDown(form As Form, key As Keys)
-        form.GetType().GetMethod("Form1_KeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, New Object() {form, New KeyEventArgs(key)})
-    End Sub
-
     <Fact>
     Public Sub PepperHitScoresKeepsTheBestAndPlacesTheNextPickle()
         Fresh()
         Dim game = OpenDefend()
         Assert.True(game.Visible)
         Raise(game, "lblStart_Click")
-        KeyDown(game, Keys.Space)
+        Key(game, "Form1_KeyDown", Keys.Space)
         Raise(game, "timBananaThrow_Tick")
         game.picEnemy1.Location = game.picShot.Location
         Raise(game, "timGame_Tick")

@@ -23,16 +23,16 @@ Public Class DuelTests
     Public Sub PlayersThrowAgainWhileStandingOnTheSpentPepper()
         Fresh()
         Dim f = Duel()
-        Key(f, Keys.Space)
-        Key(f, Keys.Q)
+        Key(f, "Form1_KeyDown", Keys.Space)
+        Key(f, "Form1_KeyDown", Keys.Q)
         Raise(f, "timBananaThrow_Tick")
         Raise(f, "timBananaThrow2_Tick")
         ' The peppers end at Left 245 and 260; each player walks onto the other's.
-        Key(f, Keys.Right)
-        Key(f, Keys.A)
+        Key(f, "Form1_KeyDown", Keys.Right)
+        Key(f, "Form1_KeyDown", Keys.A)
         Tick(f, 110)
-        Key(f, Keys.Space)
-        Key(f, Keys.Q)
+        Key(f, "Form1_KeyDown", Keys.Space)
+        Key(f, "Form1_KeyDown", Keys.Q)
         Assert.True(f.timBananaThrow.Enabled)
         Assert.True(f.timBananaThrow2.Enabled)
     End Sub
@@ -47,7 +47,7 @@ Public Class DuelTests
 
     ''' <summary>A player throws at the other, standing at the start, until the pepper hits.</summary>
     Private Sub Kill(f As lvlMG2, throwKey As Keys, throwTick As String, die As Timer)
-        Key(f, throwKey)
+        Key(f, "Form1_KeyDown", throwKey)
         Raise(f, throwTick)
         Tick(f, 200)
         Assert.True(die.Enabled)
@@ -56,10 +56,6 @@ Public Class DuelTests
     ''' <summary>Runs a timer's handler only if the timer is still on, as the timer would.</summary>
     Private Sub Fire(f As lvlMG2, t As Timer, handler As String)
         If t.Enabled Then Raise(f, handler)
-    End Sub
-
-    Private Sub Key(f As Form, k As Keys)
-        f.GetType().GetMethod("Form1_KeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {f, New KeyEventArgs(k)})
     End Sub
 
     Private Sub Tick(f As lvlMG2, n As Integer)

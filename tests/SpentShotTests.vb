@@ -9,13 +9,13 @@ Public Class SpentShotTests
         Raise(Forms.fMap, "btnMG1_Click")
         Dim f = Forms.lvlMG1part1
         Raise(f, "lblStart_Click")
-        Key(f, Keys.Up)
+        Key(f, "Form1_KeyDown", Keys.Up)
         Tick(f, f.timGame, 50)
         ' On the ceiling at Left 12; the shot ends at Left 165, in the pickle's path (136 to 276).
-        Key(f, Keys.Space)
+        Key(f, "Form1_KeyDown", Keys.Space)
         Tick(f, f.timGame, 140)
         Assert.Equal(146, f.picEnemy1.Left)
-        Key(f, Keys.Space)
+        Key(f, "Form1_KeyDown", Keys.Space)
         Tick(f, f.timGame, 30)
         Assert.Equal(-100, f.picEnemy1.Top)
     End Sub
@@ -27,24 +27,20 @@ Public Class SpentShotTests
         Raise(Forms.fMap, "btnCoOp_Click")
         Dim f = Forms.lvlMG4
         Raise(f, "lblStart_Click")
-        Key(f, Keys.Space)
-        Key(f, Keys.Q)
+        Key(f, "Form1_KeyDown", Keys.Space)
+        Key(f, "Form1_KeyDown", Keys.Q)
         Raise(f, "timBananaThrow_Tick")
         Raise(f, "timBananaThrow2_Tick")
         ' Each player crosses to the other surface and walks onto where the partner's shot ends.
-        Key(f, Keys.Up)
-        Key(f, Keys.Right)
-        Key(f, Keys.S)
-        Key(f, Keys.D)
+        Key(f, "Form1_KeyDown", Keys.Up)
+        Key(f, "Form1_KeyDown", Keys.Right)
+        Key(f, "Form1_KeyDown", Keys.S)
+        Key(f, "Form1_KeyDown", Keys.D)
         Tick(f, f.timGame, 110)
-        Key(f, Keys.Space)
-        Key(f, Keys.Q)
+        Key(f, "Form1_KeyDown", Keys.Space)
+        Key(f, "Form1_KeyDown", Keys.Q)
         Assert.True(f.timBananaThrow.Enabled)
         Assert.True(f.timBananaThrow2.Enabled)
-    End Sub
-
-    Private Sub Key(f As Form, k As Keys)
-        f.GetType().GetMethod("Form1_KeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {f, New KeyEventArgs(k)})
     End Sub
 
     Private Sub Tick(f As Form, timGame As Timer, n As Integer)
