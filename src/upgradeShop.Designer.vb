@@ -57,7 +57,7 @@ Partial Class upgradeShop
         Me.lblPoints.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPoints.Location = New System.Drawing.Point(233, 8)
         Me.lblPoints.Name = "lblPoints"
-        Me.lblPoints.Size = New System.Drawing.Size(39, 13)
+        Me.lblPoints.Size = New System.Drawing.Size(39, 15)
         Me.lblPoints.TabIndex = 1
         Me.lblPoints.Text = "0"
         Me.lblPoints.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
