@@ -109,15 +109,15 @@ Public Class lvl3
                             direction = 0
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -365,6 +365,9 @@ Public Class lvl3
             timBananaThrow.Enabled = False
             shootingAnimation = 0
             timEnemyShoot.Enabled = False
+            timEnemyShooting.Enabled = False
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
             enemyShotRange = 0
             enemyShoot = False
             picApple.Top = 0
@@ -474,6 +477,8 @@ Public Class lvl3
     ''' shot starts 20 px below the banana's top and 10 px inside its leading edge.
     ''' </summary>
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -522,6 +527,7 @@ Public Class lvl3
         picBanana.Left = 12
         picBanana.Top = 295
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandUpLeft
         animationGravity = 1
