@@ -111,9 +111,9 @@ Public Class lvl11
                         looking = 1
                     End If
                 Case Keys.Space
-                    ' While the pepper overlaps enemy 1, Space is ignored. During the explosion
-                    ' the pepper sits on the enemy, so a new throw cannot replace it.
-                    If picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Then
+                    ' While the pepper overlaps enemy 1 or enemy 3, Space is ignored. During the
+                    ' explosion the pepper sits on the enemy, so a new throw cannot replace it.
+                    If picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Or picShot.Bounds.IntersectsWith(picEnemy3.Bounds) Then
                     Else
                         If timGame.Enabled = True Then
                             If shootingAnimation = False Then
@@ -122,15 +122,15 @@ Public Class lvl11
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -421,6 +421,9 @@ Public Class lvl11
             ' is open, and a running timer would repeat this win branch on every tick.
             timGame.Enabled = False
             lblStart.Visible = True
+            timPepperExplode.Enabled = False
+            timPepperExplode2.Enabled = False
+            picShot.Width = 10
             picBanana.Image = My.Resources.GBStandDownRight
             picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
             picEnemy3.Image = My.Resources.pickle_moveLeftUp
@@ -481,6 +484,7 @@ Public Class lvl11
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
                     seedRange = 0
+                    seedDirection = looking
                     seedShooting = True
                     My.Settings.seeds -= 1
                 End If
@@ -556,6 +560,8 @@ Public Class lvl11
     ''' 10 px in from the banana's edge and 20 px below its top.
     ''' </summary>
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -609,6 +615,7 @@ Public Class lvl11
         ' Cancel any pending explosion, so an enemy that was just put back is not removed again.
         timPepperExplode.Enabled = False
         timPepperExplode2.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
         picEnemy3.Image = My.Resources.pickle_moveLeftUp
