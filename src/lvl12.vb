@@ -133,15 +133,15 @@ Public Class lvl12
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -550,6 +550,9 @@ Public Class lvl12
             timBananaThrow.Enabled = False
             shootingAnimation = False
             timEnemyShoot.Enabled = False
+            timEnemyShooting.Enabled = False
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
             enemyShotRange = 0
             enemyShoot = False
             picApple.Top = 0
@@ -608,6 +611,7 @@ Public Class lvl12
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
                     seedRange = 0
+                    seedDirection = looking
                     seedShooting = True
                     My.Settings.seeds -= 1
                 End If
@@ -676,6 +680,7 @@ Public Class lvl12
 
     'banana shoot
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
         picShot.Top = picBanana.Top + 20
 
         If shotDirection = 1 Then
@@ -688,6 +693,7 @@ Public Class lvl12
 
         picShot.Image = My.Resources.r_h_c_p_s
         picShot.Visible = True
+        shotRange = 0
         shooting = 1
         If looking = 1 Then
             If animationGravity = 1 Then
@@ -728,9 +734,11 @@ Public Class lvl12
         looking = 1
         picBanana.Left = 12
         picBanana.Top = 295
+        onWall = 0
         ' A pending explosion would otherwise fire after the restart and send the freshly placed
         ' enemy1 to Top -100.
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
 
