@@ -128,9 +128,9 @@ Public Class lvl13
                         looking = 1
                     End If
                 Case Keys.Space
-                    ' Throwing is ignored while the pepper still overlaps enemy 1. That happens
-                    ' during the explosion, when picShot is left in place.
-                    If picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Then
+                    ' Throwing is ignored while the pepper still overlaps enemy 1 or enemy 3 is
+                    ' exploding. That happens during the explosion, when picShot is left in place.
+                    If picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Or timPepperExplode2.Enabled Then
                         Exit Sub
                     End If
                     If timGame.Enabled = True Then
@@ -140,15 +140,15 @@ Public Class lvl13
                             direction = 0
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -560,6 +560,7 @@ Public Class lvl13
             looking = 1
             picBanana.Left = 12
             picBanana.Top = 295
+            onWall = 0
             timGame.Enabled = False
             lblStart.Visible = True
             picBanana.Image = My.Resources.GBStandDownRight
@@ -570,6 +571,11 @@ Public Class lvl13
             shootingAnimation = False
             timEnemyShoot.Enabled = False
             timEnemyShoot2.Enabled = False
+            timEnemyShooting.Enabled = False
+            timEnemyShooting2.Enabled = False
+            timPepperExplode.Enabled = False
+            timPepperExplode2.Enabled = False
+            picShot.Width = 10
             enemyShotRange = 0
             enemyShoot = False
             enemyShotRange2 = 0
@@ -630,6 +636,7 @@ Public Class lvl13
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
                     seedRange = 0
+                    seedDirection = looking
                     seedShooting = True
                     My.Settings.seeds -= 1
                 End If
@@ -697,6 +704,8 @@ Public Class lvl13
     End Sub
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         ' The pepper appears 20 px below the banana's top and overlaps its front edge by 10 px.
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
@@ -753,7 +762,10 @@ Public Class lvl13
         looking = 1
         picBanana.Left = 12
         picBanana.Top = 295
+        onWall = 0
         timPepperExplode.Enabled = False
+        timPepperExplode2.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandUpLeft
         picEnemy3.Image = My.Resources.pickThrowAplStandUpLeft
