@@ -139,15 +139,15 @@ Public Class lvl14
                             direction = 0
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -469,6 +469,7 @@ Public Class lvl14
                     ' Seeds fire on key release, so holding W fires one seed rather than one per
                     ' autorepeat.
                     mdlSeed.shooting(picSeed, picBanana, looking)
+                    seedDirection = looking
                     seedRange = 0
                     seedShooting = True
                     'user loses a seed
@@ -521,6 +522,8 @@ Public Class lvl14
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot starts 20 px below the sprite's top and 10 px in from the side it faces.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = (picBanana.Right - 10)
@@ -582,6 +585,7 @@ Public Class lvl14
         picSeed.Visible = False
         timBananaThrow.Enabled = False
         shootingAnimation = False
+        onWall = 0
         DieTimer.Enabled = False
         timGame.Enabled = True
     End Sub
