@@ -128,7 +128,7 @@ Public Class lvl16
                     End If
                 Case Keys.Space
                     Dim bananaMouth As Rectangle = picShot.Bounds()
-                    If bananaMouth.IntersectsWith(picEnemy1.Bounds()) Then
+                    If bananaMouth.IntersectsWith(picEnemy1.Bounds()) Or bananaMouth.IntersectsWith(picEnemy3.Bounds()) Then
 
                     ElseIf timGame.Enabled = True Then
                         If shootingAnimation <> True Then
@@ -138,15 +138,15 @@ Public Class lvl16
                             direction = 0
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -517,6 +517,9 @@ Public Class lvl16
             looking = 1
             picBanana.Left = 12
             picBanana.Top = 295
+            timPepperExplode.Enabled = False
+            timPepperExplode2.Enabled = False
+            picShot.Width = 10
             timGame.Enabled = False
             lblStart.Visible = True
             picBanana.Image = My.Resources.GBStandDownRight
@@ -527,6 +530,8 @@ Public Class lvl16
             shootingAnimation = False
             timEnemyShoot.Enabled = False
             timEnemyShoot2.Enabled = False
+            timEnemyShooting.Enabled = False
+            timEnemyShooting2.Enabled = False
             enemyShotRange = 0
             enemyShoot = False
             enemyShotRange2 = 0
@@ -582,6 +587,7 @@ Public Class lvl16
                 ' throw fires on key release, so holding W throws once.
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
+                    seedDirection = looking
                     seedRange = 0
                     seedShooting = True
                     My.Settings.seeds -= 1
@@ -662,6 +668,8 @@ Public Class lvl16
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot appears 20 px below the banana's top, 10 px inside its leading edge.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -715,6 +723,8 @@ Public Class lvl16
         picBanana.Left = 12
         picBanana.Top = 295
         timPepperExplode.Enabled = False
+        timPepperExplode2.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
         picEnemy3.Image = My.Resources.pickThrowAplStandUpLeft
