@@ -110,15 +110,15 @@ Public Class lvl1
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -366,6 +366,8 @@ Public Class lvl1
             animationGravity = 1
             timBananaThrow.Enabled = False
             shootingAnimation = False
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
             MsgBox("you won!")
             Me.Hide()
             lvl2.Show()
@@ -483,6 +485,8 @@ Public Class lvl1
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The pepper appears 1500 ms after Space, 20 px below the banana's top and 10 px inside
         ' the side it faces.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -525,8 +529,10 @@ Public Class lvl1
         looking = 1
         picBanana.Left = 12
         picBanana.Top = 295
+        onWall = 0
         ' A pending explosion is cancelled so it cannot move the enemy away again after the reset.
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         animationGravity = 1
         timBananaThrow.Enabled = False
