@@ -122,15 +122,15 @@ Public Class lvl22
                                 Me.shootingAnimation = True
 
                                 If Me.animationGravity = 1 Then
-                                    If Me.shotDirection = 1 Then
+                                    If Me.looking = 1 Then
                                         Me.picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf Me.shotDirection = 2 Then
+                                    ElseIf Me.looking = 2 Then
                                         Me.picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf Me.animationGravity = 2 Then
-                                    If Me.shotDirection = 1 Then
+                                    If Me.looking = 1 Then
                                         Me.picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf Me.shotDirection = 2 Then
+                                    ElseIf Me.looking = 2 Then
                                         Me.picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -487,6 +487,7 @@ Public Class lvl22
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(Me.picSeed, Me.picBanana, Me.looking)
                     Me.seedRange = 0
+                    Me.seedDirection = Me.looking
                     Me.seedShooting = True
                     My.Settings.seeds -= 1
                 End If
@@ -552,6 +553,8 @@ Public Class lvl22
     End Sub
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        Me.shotDirection = Me.looking
+        Me.shotRange = 0
         ' The shot appears 20 px below the banana's top, 10 px inside its leading edge.
         Me.picShot.Top = Me.picBanana.Top + 20
         If Me.shotDirection = 1 Then
