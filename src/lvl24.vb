@@ -147,15 +147,15 @@ Public Class lvl24
                         direction = 0
                         shootingAnimation = True
                         If animationGravity = 1 Then
-                            If shotDirection = 1 Then
+                            If looking = 1 Then
                                 picBanana.Image = My.Resources.GBThrowDownRight
-                            ElseIf shotDirection = 2 Then
+                            ElseIf looking = 2 Then
                                 picBanana.Image = My.Resources.GBThrowDownLeft
                             End If
                         ElseIf animationGravity = 2 Then
-                            If shotDirection = 1 Then
+                            If looking = 1 Then
                                 picBanana.Image = My.Resources.GBThrowUpRight
-                            ElseIf shotDirection = 2 Then
+                            ElseIf looking = 2 Then
                                 picBanana.Image = My.Resources.GBThrowUpLeft
                             End If
                         End If
@@ -511,6 +511,7 @@ Public Class lvl24
             shootingAnimation = False
             timEnemyShoot.Enabled = False
             timEnemyShooting.Enabled = False
+            timDie.Enabled = False
             enemyShotRange = 0
             enemyShoot = False
             picApple.Top = 0
@@ -570,6 +571,7 @@ Public Class lvl24
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
                     seedRange = 0
+                    seedDirection = looking
                     seedShooting = True
                     My.Settings.seeds -= 1
                 End If
@@ -644,6 +646,8 @@ Public Class lvl24
 
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         ' The shot starts 20 pixels below the banana's top, on the side it was thrown toward.
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
