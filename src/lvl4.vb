@@ -127,15 +127,15 @@ Public Class lvl4
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -455,6 +455,9 @@ Public Class lvl4
             timBananaThrow.Enabled = False
             shootingAnimation = False
             timEnemyShoot.Enabled = False
+            timEnemyShooting.Enabled = False
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
             enemyShotRange = 0
             enemyShoot = False
             picApple.Top = 0
@@ -507,6 +510,7 @@ Public Class lvl4
             If e.KeyCode = Keys.W Then
                 If My.Settings.seeds > 0 Then
                     Call mdlSeed.shooting(picSeed, picBanana, looking)
+                    seedDirection = looking
                     seedRange = 0
                     seedShooting = True
                     My.Settings.seeds -= 1
@@ -571,6 +575,8 @@ Public Class lvl4
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot appears 20 px below the banana's top, 10 px in from the side it faces.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -616,6 +622,8 @@ Public Class lvl4
         picBanana.Left = 12
         picBanana.Top = 295
         timPepperExplode.Enabled = False
+        picShot.Width = 10
+        onWall = 0
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
         animationGravity = 1
