@@ -111,9 +111,10 @@ Public Class lvl6
                         looking = 1
                     End If
                 Case Keys.Space
-                    ' Space is ignored while the exploding pepper still overlaps enemy1, which
-                    ' lasts until timPepperExplode moves the enemy away after 1800 ms.
-                    If (picShot.Bounds.IntersectsWith(picEnemy1.Bounds)) Then
+                    ' Space is ignored while the exploding pepper still overlaps enemy1 or enemy3,
+                    ' which lasts until timPepperExplode or timPepperExplode2 moves that enemy away
+                    ' after 1800 ms.
+                    If (picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Or picShot.Bounds.IntersectsWith(picEnemy3.Bounds)) Then
                     Else
                         If (timGame.Enabled = True) Then
                             If shootingAnimation = False Then
@@ -123,16 +124,16 @@ Public Class lvl6
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
 
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -522,6 +523,10 @@ Public Class lvl6
             animationGravity = 1
             timBananaThrow.Enabled = False
             shootingAnimation = False
+            timPepperExplode.Enabled = False
+            timPepperExplode2.Enabled = False
+            picShot.Width = 10
+            picShot.Image = My.Resources.r_h_c_p_s
             timEnemyShoot.Enabled = False
             timEnemyShooting.Enabled = False
             enemyShotRange = 0
@@ -579,6 +584,7 @@ Public Class lvl6
                 ' repeat. The count lives in settings and is only written to disk by lblClose.
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
+                    seedDirection = looking
                     seedRange = 0
                     seedShooting = True
                     My.Settings.seeds -= 1
@@ -643,6 +649,8 @@ Public Class lvl6
     End Sub
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         'set shot position
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
@@ -692,10 +700,12 @@ Public Class lvl6
         looking = 1
         picBanana.Left = 12
         picBanana.Top = 295
+        onWall = 0
         ' Pending explosion timers are cancelled so they cannot move a freshly respawned enemy1 or
         ' enemy3 to -100.
         timPepperExplode.Enabled = False
         timPepperExplode2.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
         picEnemy3.Image = My.Resources.pickle_moveLeftUp
