@@ -130,16 +130,16 @@ Public Class lvl9
                             'takes the facing direction and checks if facing
                             'up or down, and then plays the correct animation -
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight 'facing down and shooting right
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft 'facing down and shooting left
                                 End If
 
                             ElseIf animationGravity = 2 Then 'if facing up
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight 'facing up and shooting right
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft 'facing up and shooting left
                                 End If
 
@@ -422,7 +422,10 @@ Public Class lvl9
             picEnemy1.Image = My.Resources.pickThrowAplStandUpLeft
             animationGravity = 1
             timBananaThrow.Enabled = False 'stops push when not moving
+            timPepperExplode.Enabled = False 'just in case the explosion timer is still running
+            picShot.Width = 10
             shootingAnimation = False 'stops shooting with animation
+            timEnemyShooting.Enabled = False 'stops the enemy throw animation
             timEnemyShoot.Enabled = False 'stops enemy shoot
             enemyShotRange = 0
             enemyShoot = False
@@ -544,6 +547,8 @@ Public Class lvl9
     'timer for the banana thrown 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         'this is the timer that handles the bananas throwing 
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20 'put below bananas legs 
         If shotDirection = 1 Then 'if shoot direction right
             ' The shot starts 10 px inside the banana's edge on the throwing side.
@@ -599,6 +604,7 @@ Public Class lvl9
         ' If the explosion timer were still running, it would move the respawned enemy off the
         ' form.
         timPepperExplode.Enabled = False 'just in case the explosion timer is still running
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight 'going down
         picEnemy1.Image = My.Resources.pickThrowAplStandUpLeft
         animationGravity = 1
