@@ -155,15 +155,15 @@ Public Class lvl2
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -438,6 +438,9 @@ Public Class lvl2
             animationGravity = 1
             timBananaThrow.Enabled = False
             shootingAnimation = False
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
+            picShot.Image = My.Resources.r_h_c_p_s
             ' The level update after this derives the number from Name "lvl2": Mid gives "2", and
             ' adding 1 gives 3.
             MsgBox("you won!")
@@ -552,6 +555,7 @@ Public Class lvl2
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot starts 20 px below the banana's top, inset 10 px on the side it is thrown
         ' toward.
+        shotDirection = looking
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -560,6 +564,7 @@ Public Class lvl2
         End If
         picShot.Image = My.Resources.r_h_c_p_s
         picShot.Visible = True
+        shotRange = 0
         shooting = 1
         If looking = 1 Then
             If animationGravity = 1 Then
@@ -598,6 +603,7 @@ Public Class lvl2
         picBanana.Top = 295
         ' Stops a pending explosion from moving the respawned pickle off screen.
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         animationGravity = 1
         timBananaThrow.Enabled = False
