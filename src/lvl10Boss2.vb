@@ -182,11 +182,11 @@ Public Class lvl10Boss2
 
                             If animationGravity = 1 Then
 
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
 
                                     picBanana.Image = My.Resources.GBThrowDownRight
 
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
 
                                     picBanana.Image = My.Resources.GBThrowDownLeft
 
@@ -194,11 +194,11 @@ Public Class lvl10Boss2
 
                             ElseIf animationGravity = 2 Then
 
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
 
                                     picBanana.Image = My.Resources.GBThrowUpRight
 
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
 
                                     picBanana.Image = My.Resources.GBThrowUpLeft
 
@@ -499,6 +499,7 @@ Public Class lvl10Boss2
 
                     ' The game loop stops here, but the rest of this tick still runs.
                     timGame.Enabled = False
+                    timBananaThrow.Enabled = False
                     timPepperExplode.Enabled = True
 
                 End If
@@ -508,7 +509,7 @@ Public Class lvl10Boss2
         End If
 
         ' Spikes sit at both side edges, so walking off either end kills the banana.
-        If picBanana.Bounds.IntersectsWith(picSpike1.Bounds) Or picBanana.Bounds.IntersectsWith(picSpike2.Bounds) Then
+        If (picBanana.Bounds.IntersectsWith(picSpike1.Bounds) Or picBanana.Bounds.IntersectsWith(picSpike2.Bounds)) And timPepperExplode.Enabled = False Then
 
             timGame.Enabled = False
             timBananaThrow.Enabled = False
@@ -541,7 +542,7 @@ Public Class lvl10Boss2
 
         End If
 
-        If picBanana.Bounds.IntersectsWith(picBoss.Bounds) Then
+        If picBanana.Bounds.IntersectsWith(picBoss.Bounds) And timPepperExplode.Enabled = False Then
 
             timGame.Enabled = False
             timBananaThrow.Enabled = False
@@ -579,7 +580,7 @@ Public Class lvl10Boss2
         ' The bar's Maximum is 4 and bossHP only falls from 3 to 0, so Value ranges from 4 down to
         ' 1. A bossHP outside 0 to 3 would push Value past the bar's range, and ProgressBar throws
         ' on that.
-        prbBossHP.Value = bossHP + 1
+        If timPepperExplode.Enabled = False Then prbBossHP.Value = bossHP + 1
 
     End Sub
 
@@ -699,6 +700,7 @@ Public Class lvl10Boss2
         shooting = 0
         picShot.Top = 0
         picShot.Visible = False
+        picShot.Width = 10
         direction = 0
         bananaPlace = 1
         movingDown = 0
@@ -751,8 +753,10 @@ Public Class lvl10Boss2
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
 
 
-        ' There is only one shot picture, so throwing again moves it here and restarts its range
-        ' from wherever the last shot left off.
+        ' There is only one shot picture, so throwing again moves it here, restarts its range
+        ' and sends it the way the banana faces now.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
