@@ -106,15 +106,15 @@ Public Class lvl17
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -342,6 +342,8 @@ Public Class lvl17
             looking = 1
             picBanana.Left = 12
             picBanana.Top = 295
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
             timGame.Enabled = False
             lblStart.Visible = True
             picBanana.Image = My.Resources.GBStandDownRight
@@ -433,6 +435,8 @@ Public Class lvl17
     End Sub
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot appears 20 px below the player's top, 10 px inside the side it faces.
+        shotRange = 0
+        shotDirection = looking
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -476,7 +480,9 @@ Public Class lvl17
         looking = 1
         picBanana.Left = 12
         picBanana.Top = 295
+        onWall = 0
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         animationGravity = 1
         timBananaThrow.Enabled = False
