@@ -144,16 +144,16 @@ Public Class lvl18
                             shootingAnimation = True
                             'Gravity animations (down).
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                                 'Gravity animations (up).
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -421,6 +421,8 @@ Public Class lvl18
 
             picBanana.Left = 12
             picBanana.Top = 295
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
             ' timGame is stopped before the modal message boxes. They keep pumping messages, so
             ' the game would otherwise keep ticking behind them.
             timGame.Enabled = False
@@ -431,6 +433,7 @@ Public Class lvl18
             timBananaThrow.Enabled = False
             shootingAnimation = False
             timEnemyShoot.Enabled = False
+            timEnemyShooting.Enabled = False
             enemyShotRange = 0
             enemyShoot = False
             picApple.Top = 0
@@ -544,6 +547,8 @@ Public Class lvl18
     End Sub
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot spawns 20 px below the banana's top, 10 px inside whichever edge it faces.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         'Sets the banana in the right position.
         If shotDirection = 1 Then
@@ -595,9 +600,11 @@ Public Class lvl18
 
         picBanana.Left = 12
         picBanana.Top = 295
+        onWall = 0
         ' A pending explosion is cancelled so it cannot move the enemy off screen after the
         ' respawn.
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
         animationGravity = 1
