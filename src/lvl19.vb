@@ -129,15 +129,15 @@ Public Class lvl19
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -465,6 +465,8 @@ Public Class lvl19
             looking = 1
             picBanana.Left = 12
             picBanana.Top = 295
+            timPepperExplode.Enabled = False
+            picShot.Width = 10
             ' This must stay before MsgBox, since the modal dialog keeps processing messages and a
             ' running timer would tick again and repeat the win.
             timGame.Enabled = False
@@ -475,6 +477,7 @@ Public Class lvl19
             timBananaThrow.Enabled = False
             shootingAnimation = False
             timEnemyShoot.Enabled = False
+            timEnemyShooting.Enabled = False
             enemyShotRange = 0
             enemyShoot = False
             picApple.Top = 0
@@ -527,6 +530,7 @@ Public Class lvl19
                 ' seed fires on release of W.
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
+                    seedDirection = looking
                     seedRange = 0
                     seedShooting = True
                     My.Settings.seeds -= 1
@@ -593,6 +597,8 @@ Public Class lvl19
     ''' front edge for the facing side, and ends the throw pose.
     ''' </summary>
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -642,9 +648,11 @@ Public Class lvl19
         looking = 1
         picBanana.Left = 12
         picBanana.Top = 295
+        onWall = 0
         ' This stops a pending explosion tick, which would otherwise move the restored enemy off
         ' screen again.
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandDownLeft
         animationGravity = 1
