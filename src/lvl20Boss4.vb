@@ -135,15 +135,15 @@ Public Class lvl20Boss4
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -264,6 +264,7 @@ Public Class lvl20Boss4
                     picBoss.Image = My.Resources.pickBoss4Die
                     timPepperExplode.Enabled = True
                     timGame.Enabled = False
+                    timBananaThrow.Enabled = False
                 Else
                     picShot.Top = 0
                     picShot.Visible = False
@@ -361,6 +362,7 @@ Public Class lvl20Boss4
                 If ability = 0 Then
                     Dim aa As Integer = 200
                     For idx As Integer = 0 To 9
+                        If apple(idx) IsNot Nothing Then apple(idx).Dispose()
                         apple(idx) = New PictureBox
                         With apple(idx)
                             .Left = picBoss.Left + aa
@@ -552,7 +554,7 @@ Public Class lvl20Boss4
         ' While timGame runs, phase stays between 1 and 4, which gives bar values from 4 down to 1
         ' against a Maximum of 4. A ProgressBar throws on a value outside 0 to 4. The final hit
         ' sets 0 directly.
-        prbBossHP.Value = 5 - phase
+        If timPepperExplode.Enabled = False Then prbBossHP.Value = 5 - phase
 
 
         'check achivments
@@ -648,6 +650,8 @@ Public Class lvl20Boss4
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         picShot.Top = picBanana.Top + 20
+        shotRange = 0
+        shotDirection = looking
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
         ElseIf shotDirection = 2 Then
@@ -710,11 +714,13 @@ Public Class lvl20Boss4
         waitCount = 0
         freeze = 0
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picBoss.Image = My.Resources.pickBoss4Stand
         animationGravity = 1
         timBananaThrow.Enabled = False
         shootingAnimation = False
+        timChangeAbility.Enabled = False
         timDie.Enabled = False
         timGame.Enabled = True
     End Sub
