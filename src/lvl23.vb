@@ -133,15 +133,15 @@ Public Class lvl23
                             direction = 0
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -508,6 +508,7 @@ Public Class lvl23
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
                     seedRange = 0
+                    seedDirection = looking
                     seedShooting = True
                     My.Settings.seeds -= 1
                 End If
@@ -574,6 +575,7 @@ Public Class lvl23
     End Sub
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
         ' The shot appears 20 px below the player's Top, 10 px inside the edge it is thrown from.
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
@@ -583,6 +585,7 @@ Public Class lvl23
         End If
         picShot.Image = My.Resources.r_h_c_p_s
         picShot.Visible = True
+        shotRange = 0
         shooting = 1
         If looking = 1 Then
             If animationGravity = 1 Then
