@@ -157,21 +157,21 @@ Public Class lvl25Boss5
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
                                     'if the banana is upside down and looking right
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         'animation
                                         picBanana.Image = My.Resources.GBThrowDownRight
                                         'if the banana is upside down and looking left
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         'animation
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
                                     'if the banana is upright and looking right
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         'animation
                                         picBanana.Image = My.Resources.GBThrowUpRight
                                         'if the banana is upright and looking left
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         'animation
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
@@ -287,6 +287,7 @@ Public Class lvl25Boss5
                     timGame.Enabled = False
                     timChangeAbillity.Enabled = False
                     timStun.Enabled = False
+                    timBananaThrow.Enabled = False
                     ' win() runs when timPepperExplode fires 1800 ms later, so the explosion image
                     ' stays up until then.
                     timPepperExplode.Enabled = True
@@ -304,6 +305,8 @@ Public Class lvl25Boss5
                     ' again only in phases 2, 4 and 6.
                     following = False
                     picHomingMine.Top = -100
+                    Controls.Remove(rock(0))
+                    Controls.Remove(rock(1))
                     If animationGravity = 1 Then
                         'if the banana is upright and looking right
                         If looking = 2 Then
@@ -504,6 +507,7 @@ Public Class lvl25Boss5
                             ' The rocks are created only once per attack, because waitCount is
                             ' raised below and only reset when the boss next poses.
                             For i = 0 To 1
+                                If rock(i) IsNot Nothing Then rock(i).Dispose()
                                 rock(i) = New PictureBox ' new pictureBox
                                 With rock(i) ' settings pictureBox
                                     .Top = picFloor2.Bottom
@@ -644,6 +648,7 @@ Public Class lvl25Boss5
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         e1PX = picBoss.Left
         e1PY = picBoss.Top
+        shot.Top = -100
     End Sub
 
     Private Sub lblStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblStart.Click
@@ -693,6 +698,8 @@ Public Class lvl25Boss5
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         'banana throw animation over
         picShot.Top = picBanana.Top + 20
+        shotRange = 0
+        shotDirection = looking
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
         ElseIf shotDirection = 2 Then
@@ -807,6 +814,7 @@ Public Class lvl25Boss5
         picBanana.Top = 295
 
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         'animation
         picBanana.Image = My.Resources.GBStandDownRight
         picBoss.Image = My.Resources.pickBoss5StandDown1
