@@ -151,15 +151,15 @@ Public Class lvl5Boss1
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -352,6 +352,8 @@ Public Class lvl5Boss1
                     ' Hitting the other half only knocks it out through timPepperExplode, and the
                     ' next death brings it back.
                     If enemyShield = 1 Then
+                        picShot.Width = 10
+                        picShot.Image = My.Resources.r_h_c_p_s
                         picEnemy1.Top = e1PY
                         picEnemy1.Left = e1PX
                         picEnemy2.Top = e2PY
@@ -369,6 +371,7 @@ Public Class lvl5Boss1
                         looking = 1
                         picBanana.Left = 12
                         picBanana.Top = 295
+                        onWall = 0
                         timGame.Enabled = False
                         lblStart.Visible = True
                         picBanana.Image = My.Resources.GBStandDownRight
@@ -427,6 +430,8 @@ Public Class lvl5Boss1
                     enemyDirection = 0
                     timPepperExplode2.Enabled = True
                     If enemyShield = 2 Then
+                        picShot.Width = 10
+                        picShot.Image = My.Resources.r_h_c_p_s
                         picEnemy1.Top = e1PY
                         picEnemy1.Left = e1PX
                         picEnemy2.Top = e2PY
@@ -444,6 +449,7 @@ Public Class lvl5Boss1
                         looking = 1
                         picBanana.Left = 12
                         picBanana.Top = 295
+                        onWall = 0
                         timGame.Enabled = False
                         lblStart.Visible = True
                         picBanana.Image = My.Resources.GBStandDownRight
@@ -632,6 +638,7 @@ Public Class lvl5Boss1
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
                     seedRange = 0
+                    seedDirection = looking
                     seedShooting = True
                     My.Settings.seeds -= 1
                 End If
@@ -712,6 +719,8 @@ Public Class lvl5Boss1
     ''' side it faces. Movement keys stay locked by shootingAnimation until then.
     ''' </summary>
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -762,6 +771,7 @@ Public Class lvl5Boss1
         picBanana.Top = 295
         timPepperExplode.Enabled = False
         timPepperExplode2.Enabled = False
+        picShot.Width = 10
 
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickBoss1RightHalf2
