@@ -155,15 +155,15 @@ Public Class lvlExtraBoss1
                                 ' fires 1500 ms later and releases the shot.
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -388,6 +388,7 @@ Public Class lvlExtraBoss1
                         looking = 1
                         picBanana.Left = 12
                         picBanana.Top = 295
+                        onWall = 0
                         timGame.Enabled = False
                         lblStart.Visible = True
                         picBanana.Image = My.Resources.GBStandDownRight
@@ -411,6 +412,8 @@ Public Class lvlExtraBoss1
                         enemyShield = 0
                         picShield.Top = 0
                         picShield.Visible = False
+                        timEnemy2Shooting.Enabled = False
+                        picShot.Width = 10
                         MsgBox("you won!")
                         ' The 5 points are paid only once, guarded by this flag. The seed is given
                         ' on every win.
@@ -466,6 +469,7 @@ Public Class lvlExtraBoss1
                         looking = 1
                         picBanana.Left = 12
                         picBanana.Top = 295
+                        onWall = 0
                         timGame.Enabled = False
                         lblStart.Visible = True
                         picBanana.Image = My.Resources.GBStandDownRight
@@ -490,6 +494,8 @@ Public Class lvlExtraBoss1
                         picShield.Top = 0
                         picShield.Visible = False
                         timPepperExplode2.Enabled = False
+                        timEnemyShooting.Enabled = False
+                        picShot.Width = 10
                         MsgBox("you won!")
                         If My.Settings.achDisapear4 = False Then
                             My.Settings.achDisapear4 = True
@@ -645,6 +651,7 @@ Public Class lvlExtraBoss1
             If e.KeyCode = Keys.W Then
                 If My.Settings.seeds > 0 Then
                     mdlSeed.shooting(picSeed, picBanana, looking)
+                    seedDirection = looking
                     seedRange = 0
                     seedShooting = True
                     My.Settings.seeds -= 1
@@ -723,6 +730,8 @@ Public Class lvlExtraBoss1
     ''' throw moves the single picShot even if it is still in flight.
     ''' </summary>
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -776,6 +785,7 @@ Public Class lvlExtraBoss1
         picBanana.Top = 295
         timPepperExplode.Enabled = False
         timPepperExplode2.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickBoss1RightHalf2
         picEnemy2.Image = My.Resources.pickBoss1RightHalf1
