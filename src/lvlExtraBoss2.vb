@@ -161,15 +161,15 @@ Public Class lvlExtraBoss2
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -374,6 +374,7 @@ Public Class lvlExtraBoss2
                     ' Stopping timGame freezes the level while timPepperExplode (1800 ms) shows
                     ' the explosion.
                     timGame.Enabled = False
+                    timBananaThrow.Enabled = False
                     timPepperExplode.Enabled = True
                 End If
             End If
@@ -427,7 +428,7 @@ Public Class lvlExtraBoss2
         achivments(picBanana)
         ' The bar maximum is 4, so bossHP 3 fills it, and bossHP 0 still shows one segment until
         ' the killing hit.
-        prbBossHP.Value = bossHP + 1
+        If timPepperExplode.Enabled = False Then prbBossHP.Value = bossHP + 1
 
     End Sub
 
@@ -508,6 +509,7 @@ Public Class lvlExtraBoss2
         ' The boss's top never goes above 45, so a shot parked at top 0 can't overlap it.
         picShot.Top = 0
         picShot.Visible = False
+        picShot.Width = 10
         direction = 0
         bananaPlace = 1
         movingDown = 0
@@ -553,6 +555,8 @@ Public Class lvlExtraBoss2
     ''' </summary>
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
 
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -606,6 +610,7 @@ Public Class lvlExtraBoss2
         picBanana.Left = 12
         picBanana.Top = 295
         timPepperExplode.Enabled = False
+        picShot.Width = 10
 
         picBanana.Image = My.Resources.GBStandDownRight
         animationGravity = 1
