@@ -117,15 +117,15 @@ Public Class lvlExtraBoss3
                             ' 1.5 s later and launches the shot.
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -243,6 +243,7 @@ Public Class lvlExtraBoss3
                     picBoss.Image = My.Resources.pickBoss3Die
                     timPepperExplode.Enabled = True
                     timChangeAbility.Enabled = False
+                    timBananaThrow.Enabled = False
                     timGame.Enabled = False
                 Else
                     picShot.Top = 0
@@ -368,6 +369,10 @@ Public Class lvlExtraBoss3
                 timDie.Enabled = True
             End If
         Next
+        ' A touch in the tick of the winning hit leaves the level to timPepperExplode.
+        If phase > 3 Then
+            timDie.Enabled = False
+        End If
 
         'part 2: boss movements
         If phase = 1 Then
@@ -660,6 +665,7 @@ Public Class lvlExtraBoss3
         picBanana.Left = 12
         picBanana.Top = 295
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picBoss.Image = My.Resources.pickBoss3Stand
         animationGravity = 1
@@ -695,6 +701,8 @@ Public Class lvlExtraBoss3
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' There is only one shot control. A throw while a shot is in flight relaunches that same
         ' control from the banana.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
