@@ -110,15 +110,15 @@ Public Class lvlExtraBoss4
                             direction = 0
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -220,7 +220,9 @@ Public Class lvlExtraBoss4
                     picShot.Image = My.Resources.r_h_c_p_ex
                     picBoss.Image = My.Resources.pickBoss4Die
                     timPepperExplode.Enabled = True
+                    timBananaThrow.Enabled = False
                     timGame.Enabled = False
+                    Exit Sub
                 Else
                     picShot.Top = 0
                     picShot.Visible = False
@@ -306,6 +308,7 @@ Public Class lvlExtraBoss4
                 If ability = 0 Then
                     Dim estX As Integer = 200
                     For i As Integer = 0 To 9
+                        If apple(i) IsNot Nothing Then apple(i).Dispose()
                         apple(i) = New PictureBox
                         With apple(i)
                             ' With the boss at 451, apples start at x 651, 666, ..., 786, beyond
@@ -499,7 +502,7 @@ Public Class lvlExtraBoss4
     End Sub
 
     Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
-        If timGame.Enabled = True Then
+        If timGame.Enabled = True Or timSendBack.Enabled = True Then
             If e.KeyCode = Keys.Right Then
                 ' Releasing a key only stops walking when it matches the current direction, so
                 ' releasing Left while walking right has no effect.
@@ -577,6 +580,8 @@ Public Class lvlExtraBoss4
     End Sub
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotRange = 0
+        shotDirection = looking
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -644,6 +649,7 @@ Public Class lvlExtraBoss4
         animationGravity = 1
         timBananaThrow.Enabled = False
         shootingAnimation = False
+        timChangeAbility.Enabled = False
         timDie.Enabled = False
         timGame.Enabled = True
     End Sub
