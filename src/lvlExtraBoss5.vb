@@ -110,15 +110,15 @@ Public Class lvlExtraBoss5
                             direction = 0
                             shootingAnimation = True
                             If animationGravity = 1 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowDownRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowDownLeft
                                 End If
                             ElseIf animationGravity = 2 Then
-                                If shotDirection = 1 Then
+                                If looking = 1 Then
                                     picBanana.Image = My.Resources.GBThrowUpRight
-                                ElseIf shotDirection = 2 Then
+                                ElseIf looking = 2 Then
                                     picBanana.Image = My.Resources.GBThrowUpLeft
                                 End If
                             End If
@@ -227,6 +227,7 @@ Public Class lvlExtraBoss5
                     timGame.Enabled = False
                     timChangeAbillity.Enabled = False
                     timStun.Enabled = False
+                    timBananaThrow.Enabled = False
                     timPepperExplode.Enabled = True
                     Exit Sub
                 Else
@@ -402,6 +403,7 @@ Public Class lvlExtraBoss5
                     Else
                         If waitCount = 0 Then
                             For i As Integer = 0 To 1
+                                If rock(i) IsNot Nothing Then rock(i).Dispose()
                                 rock(i) = New PictureBox
                                 With rock(i)
                                     ' Rocks start at picFloor2.Bottom (46) and fall 5 px per tick.
@@ -507,7 +509,7 @@ Public Class lvlExtraBoss5
     ''' walking right does not halt the banana.
     ''' </summary>
     Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyUp
-        If timGame.Enabled = True Then
+        If timGame.Enabled = True Or timSendBack.Enabled = True Then
             If e.KeyCode = Keys.Right Then
                 If direction = 1 Then
                     direction = 0
@@ -583,6 +585,8 @@ Public Class lvlExtraBoss5
     ''' the throw pose.
     ''' </summary>
     Private Sub timBananaThrow_Tick(sender As Object, e As EventArgs) Handles timBananaThrow.Tick
+        shotRange = 0
+        shotDirection = looking
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -680,6 +684,7 @@ Public Class lvlExtraBoss5
         shooting = 0
         picShot.Top = 0
         picShot.Visible = False
+        picShot.Width = 10
         direction = 0
         bananaPlace = 1
         movingDown = 0
@@ -778,7 +783,7 @@ Public Class lvlExtraBoss5
         If picBanana.Left > 12 Then
             picBanana.Left -= 10
         End If
-        If bossStand = -1 Or picBoss.Top < 305 Then
+        If bossStand = -1 Or bossStandAnimation = -1 Or picBoss.Top < 305 Then
             bossDirection = 1
             bossStandAnimation = 1
             bossChangeGravity()
@@ -793,6 +798,8 @@ Public Class lvlExtraBoss5
             shot.Top = -100
             picSpike1.Left = -32
             Me.Controls.Remove(shot)
+            Me.Controls.Remove(rock(0))
+            Me.Controls.Remove(rock(1))
             ' After the first, third and fifth hits, the homing mine starts in mid-arena for the
             ' next phase.
             If phase = 2 Or phase = 4 Or phase = 6 Then
@@ -807,9 +814,17 @@ Public Class lvlExtraBoss5
 
     Private Sub timStun_Tick(sender As Object, e As EventArgs) Handles timStun.Tick
         If animationGravity = 1 Then
-            picBanana.Image = My.Resources.GBStandDownRight
+            If looking = 2 Then
+                picBanana.Image = My.Resources.GBStandDownLeft
+            Else
+                picBanana.Image = My.Resources.GBStandDownRight
+            End If
         ElseIf animationGravity = 2 Then
-            picBanana.Image = My.Resources.GBStandUpRight
+            If looking = 2 Then
+                picBanana.Image = My.Resources.GBStandUpLeft
+            Else
+                picBanana.Image = My.Resources.GBStandUpRight
+            End If
         End If
         stun = False
         timStun.Stop()
