@@ -427,8 +427,8 @@ Public Class lvlMG4
         ' After lblStart_Click the spikes span -21 to -6 and 521 to 536. A player must pass the
         ' border panels to touch them.
         If picSpike1.Bounds.IntersectsWith(picBanana.Bounds) Or picSpike2.Bounds.IntersectsWith(picBanana.Bounds) Or picBoss.Bounds.IntersectsWith(picBanana.Bounds) Or picSpikeApple.Bounds.IntersectsWith(picBanana.Bounds) Then
-            ' Stopping timGame freezes all movement and attacks. timChangeAbility is not stopped
-            ' here and may still fire during the death pause.
+            ' Stopping timGame freezes all movement and attacks. A pending timChangeAbility may
+            ' still fire during the death pause; the death reset stops it.
             timGame.Enabled = False
             timBananaThrow.Enabled = False
             timBananaThrow2.Enabled = False
@@ -509,6 +509,7 @@ Public Class lvlMG4
                         End Select
                         added = False
                         Me.Controls.Remove(fireApple(x))
+                        fireApple(x).Dispose()
                     End If
                 Next
                 For x As Integer = 0 To 3
@@ -633,6 +634,7 @@ Public Class lvlMG4
                         End Select
                         added = False
                         Me.Controls.Remove(rock(x))
+                        rock(x).Dispose()
                     End If
                 Next
                 For x As Integer = 0 To 2
@@ -790,6 +792,8 @@ Public Class lvlMG4
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot starts at hand height, 10 px inside the thrower's leading edge.
         picShot.Top = picBanana.Top + 20
+        shotRange = 0
+        shotDirection = looking
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
         ElseIf shotDirection = 2 Then
@@ -829,8 +833,11 @@ Public Class lvlMG4
         For x As Integer = 0 To 2
             Me.Controls.Remove(rock(x))
             Me.Controls.Remove(fireApple(x))
+            If rock(x) IsNot Nothing Then rock(x).Dispose()
+            If fireApple(x) IsNot Nothing Then fireApple(x).Dispose()
         Next
         Me.Controls.Remove(fireApple(3))
+        If fireApple(3) IsNot Nothing Then fireApple(3).Dispose()
         '--- banana
         shotRange = 0
         shooting = 0
@@ -850,6 +857,7 @@ Public Class lvlMG4
 
         timBananaThrow.Enabled = False
         shootingAnimation = False
+        timChangeAbility.Enabled = False
         timDie.Enabled = False
         ' The round restarts on its own after the 1500 ms death pause, with no start button.
         timGame.Enabled = True
@@ -884,6 +892,8 @@ Public Class lvlMG4
     ''' </summary>
     Private Sub timBananaThrow2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow2.Tick
         picShot2.Top = picBanana2.Top + 20
+        shotRange2 = 0
+        shotDirection2 = looking2
         If shotDirection2 = 1 Then
             picShot2.Left = picBanana2.Right - 10
         ElseIf shotDirection2 = 2 Then
@@ -917,8 +927,11 @@ Public Class lvlMG4
         For x As Integer = 0 To 2
             Me.Controls.Remove(rock(x))
             Me.Controls.Remove(fireApple(x))
+            If rock(x) IsNot Nothing Then rock(x).Dispose()
+            If fireApple(x) IsNot Nothing Then fireApple(x).Dispose()
         Next
         Me.Controls.Remove(fireApple(3))
+        If fireApple(3) IsNot Nothing Then fireApple(3).Dispose()
         '--- banana
         shotRange = 0
         shooting = 0
@@ -938,6 +951,7 @@ Public Class lvlMG4
 
         timBananaThrow.Enabled = False
         shootingAnimation = False
+        timChangeAbility.Enabled = False
         timDie.Enabled = False
         timGame.Enabled = True
         '--- banana 2
