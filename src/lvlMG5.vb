@@ -93,15 +93,15 @@ Public Class lvlMG5
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -361,11 +361,11 @@ Public Class lvlMG5
                     ' speed also drives enemy1's horizontal step, so speed pickups change the
                     ' enemy's pace as well. Both speed and gravity go back to 2 and 5 only in
                     ' timDie.
-                    speed -= 1
+                    If speed > 1 Then speed -= 1
                 Case Color.Green
                     speed += 1
                 Case Color.DarkRed
-                    gravity -= 1
+                    If gravity > 1 Then gravity -= 1
                 Case Color.DarkGreen
                     gravity += 1
             End Select
@@ -476,6 +476,8 @@ Public Class lvlMG5
         ' Fires 1500 ms after Space, so the throw pose is held that long. The shot starts 20
         ' pixels below the banana's top, 10 pixels inside its leading edge.
         picShot.Top = picBanana.Top + 20
+        shotRange = 0
+        shotDirection = looking
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
         ElseIf shotDirection = 2 Then
