@@ -99,9 +99,9 @@ Public Class lvl7
                         looking = 1
                     End If
                 Case Keys.Space
-                    ' Space is ignored while the shot still overlaps enemy 1, which lasts until
-                    ' timPepperExplode fires and moves that enemy away.
-                    If picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Then
+                    ' Space is ignored while the shot still overlaps enemy 1 or enemy 2, which lasts
+                    ' until timPepperExplode or timPepperExplode2 fires and moves that enemy away.
+                    If picShot.Bounds.IntersectsWith(picEnemy1.Bounds) Or picShot.Bounds.IntersectsWith(picEnemy2.Bounds) Then
                     Else
                         If timGame.Enabled = True Then
                             If shootingAnimation = False Then
@@ -110,15 +110,15 @@ Public Class lvl7
                                 direction = 0
                                 shootingAnimation = True
                                 If animationGravity = 1 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowDownRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowDownLeft
                                     End If
                                 ElseIf animationGravity = 2 Then
-                                    If shotDirection = 1 Then
+                                    If looking = 1 Then
                                         picBanana.Image = My.Resources.GBThrowUpRight
-                                    ElseIf shotDirection = 2 Then
+                                    ElseIf looking = 2 Then
                                         picBanana.Image = My.Resources.GBThrowUpLeft
                                     End If
                                 End If
@@ -404,6 +404,9 @@ Public Class lvl7
             shootingAnimation = False
             timEnemyShoot.Enabled = False
             timEnemyShooting.Enabled = False
+            timPepperExplode.Enabled = False
+            timPepperExplode2.Enabled = False
+            picShot.Width = 10
             enemyShotRange = 0
             enemyShoot = False
             picApple.Top = 0
@@ -499,6 +502,8 @@ Public Class lvl7
     End Sub
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
         ' The shot appears 20 px below the banana's top and 10 px inside its leading edge.
+        shotDirection = looking
+        shotRange = 0
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
@@ -547,6 +552,7 @@ Public Class lvl7
         picBanana.Top = 295
         timPepperExplode.Enabled = False
         timPepperExplode2.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         picEnemy1.Image = My.Resources.pickThrowAplStandUpLeft
         picEnemy2.Image = My.Resources.pickle_moveLeftDown
