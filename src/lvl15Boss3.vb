@@ -135,15 +135,15 @@ Case Keys.Space
                         direction = 0
                         shootingAnimation = True
                         If animationGravity = 1 Then
-                            If shotDirection = 1 Then
+                            If looking = 1 Then
                                 picBanana.Image = My.Resources.GBThrowDownRight
-                            ElseIf shotDirection = 2 Then
+                            ElseIf looking = 2 Then
                                 picBanana.Image = My.Resources.GBThrowDownLeft
                             End If
                         ElseIf animationGravity = 2 Then
-                            If shotDirection = 1 Then
+                            If looking = 1 Then
                                 picBanana.Image = My.Resources.GBThrowUpRight
-                            ElseIf shotDirection = 2 Then
+                            ElseIf looking = 2 Then
                                 picBanana.Image = My.Resources.GBThrowUpLeft
                             End If
                         End If
@@ -244,6 +244,9 @@ End If
                     timPepperExplode.Enabled = True
                     timChangeAbility.Enabled = False
                     timGame.Enabled = False
+                    timBananaThrow.Enabled = False
+                    prbBossHP.Value = 0
+                    Exit Sub
                 Else
                     picShot.Top = 0
                     picShot.Visible = False
@@ -510,7 +513,7 @@ End If
             End If
         End If
         ' Value must stay within 0..4 or ProgressBar throws. Phase 1 shows 3 and phase 3 shows 1.
-        ' The winning hit sets phase 4, which shows 0 on this same tick.
+        ' The winning hit shows 0 itself and leaves the tick before this line.
         prbBossHP.Value = 4 - phase
     End Sub
 
@@ -643,6 +646,7 @@ End If
         shooting = 0
         picShot.Top = 0
         picShot.Visible = False
+        picShot.Width = 10
         direction = 0
         bananaPlace = 1
         movingDown = 0
@@ -682,6 +686,8 @@ End If
     End Sub
 
     Private Sub timBananaThrow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timBananaThrow.Tick
+        shotDirection = looking
+        shotRange = 0
         ' The shot starts 20 px below the banana's top and 10 px inside the edge it faces.
         picShot.Top = picBanana.Top + 20
         If shotDirection = 1 Then
@@ -750,6 +756,7 @@ End If
         picBanana.Left = 12
         picBanana.Top = 295
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = My.Resources.GBStandDownRight
         animationGravity = 1
         timBananaThrow.Enabled = False
