@@ -121,6 +121,7 @@ Public Class lvlMG1part1
                             End If
 
                             picShot.Visible = True
+                            shotRange = 0
                             shooting = 1
                         Else
                             timGame.Enabled = True
