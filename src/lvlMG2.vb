@@ -704,6 +704,8 @@ Public Class lvlMG2
         'this is controlling the pepper shoot timing
         'to make it look more like the banana is throwing.
         picShot.Top = picBanana.Top + 20
+        shotRange = 0
+        shotDirection = looking
         If shotDirection = 1 Then
             picShot.Left = picBanana.Right - 10
         ElseIf shotDirection = 2 Then
@@ -752,6 +754,7 @@ Public Class lvlMG2
         ' Stopping the explosion timer here means its tick only happens if it fired before this
         ' reset.
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = Global.gravityBanana.My.Resources.GBStandDownRight
         animationGravity = 1
         timBananaThrow.Enabled = False
@@ -775,6 +778,7 @@ Public Class lvlMG2
         picBanana2.Left = 460
         picBanana2.Top = 295
         timPepperExplode2.Enabled = False
+        picShot2.Width = 10
         picBanana2.Image = Global.gravityBanana.My.Resources.GBStandDownLeft2
         animationGravity2 = 1
         timBananaThrow2.Enabled = False
@@ -793,6 +797,8 @@ Public Class lvlMG2
         'this is controlling the pepper shoot timing
         'to make it look more like the banana is throwing.
         picShot2.Top = picBanana2.Top + 20
+        shotRange2 = 0
+        shotDirection2 = looking2
         If shotDirection2 = 1 Then
             picShot2.Left = picBanana2.Right - 10
         ElseIf shotDirection2 = 2 Then
@@ -848,6 +854,7 @@ Public Class lvlMG2
         picBanana.Left = 12
         picBanana.Top = 295
         timPepperExplode.Enabled = False
+        picShot.Width = 10
         picBanana.Image = Global.gravityBanana.My.Resources.GBStandDownRight
         animationGravity = 1
         timBananaThrow.Enabled = False
@@ -869,6 +876,7 @@ Public Class lvlMG2
         picBanana2.Left = 460
         picBanana2.Top = 295
         timPepperExplode2.Enabled = False
+        picShot2.Width = 10
         picBanana2.Image = Global.gravityBanana.My.Resources.GBStandDownLeft2
         animationGravity2 = 1
         timBananaThrow2.Enabled = False
