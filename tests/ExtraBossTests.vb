@@ -1,5 +1,5 @@
 ''' <summary>
-''' Rewards for beating the extra bosses.
+''' Rewards for beating the extra bosses, and the push-back after a hit.
 ''' </summary>
 Public Class ExtraBossTests
     ''' <summary>Throws a pepper and puts it inside target, as if it had just flown there.</summary>
@@ -69,5 +69,26 @@ Public Class ExtraBossTests
         Assert.Equal(4, Settings.maxSeeds)
         Assert.Equal(50, Settings.points)
         Assert.True(lvl.lblStart.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AHitJustAfterAFloorAttackPushesBackAndPlayResumes()
+        Fresh()
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btnExtra5_Click")
+        Dim lvl = Forms.lvlExtraBoss5
+        Raise(lvl, "lblStart_Click")
+        ' A floor attack has just ended: the boss still stands on the floor, about to rise.
+        SetField(lvl, "bossStandAnimation", -1)
+        ThrowInto(lvl, lvl.picShot, lvl.picBoss)
+        Raise(lvl, "timGame_Tick")
+        Assert.True(lvl.timSendBack.Enabled)
+        For i As Integer = 1 To 20
+            If Not lvl.timSendBack.Enabled Then Exit For
+            Raise(lvl, "timSendBack_Tick")
+        Next
+        Assert.False(lvl.timSendBack.Enabled)
+        Assert.True(lvl.timGame.Enabled)
+        Assert.Equal(305, lvl.picBoss.Top)
     End Sub
 End Class

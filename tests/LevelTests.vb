@@ -92,4 +92,50 @@ Public Class LevelTests
         Assert.Equal(lvl.picBanana.Left, lvl.picSeed.Left)
         Assert.Equal(1, Settings.seeds)
     End Sub
+
+    <Fact>
+    Public Sub APepperThrownAgainAfterTurningFliesTheWayTheBananaFacesForItsFullRange()
+        Fresh()
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btn1_Click")
+        Dim lvl = Forms.lvl1
+        Raise(lvl, "lblStart_Click")
+        Key(lvl, "Form1_KeyDown", Keys.Space)
+        Raise(lvl, "timBananaThrow_Tick")
+        For i As Integer = 1 To 5
+            Raise(lvl, "timGame_Tick")
+        Next
+        Key(lvl, "Form1_KeyDown", Keys.Left)
+        Key(lvl, "Form1_KeyUp", Keys.Left)
+        Key(lvl, "Form1_KeyDown", Keys.Space)
+        Raise(lvl, "timBananaThrow_Tick")
+        Assert.Equal(lvl.picBanana.Left + 10, lvl.picShot.Left)
+        For i As Integer = 1 To Settings.range - 5
+            Raise(lvl, "timGame_Tick")
+        Next
+        Assert.True(lvl.picShot.Visible)
+        Assert.Equal(lvl.picBanana.Left + 10 - 4 * (Settings.range - 5), lvl.picShot.Left)
+    End Sub
+
+    <Fact>
+    Public Sub WinningWhileTheEnemyExplodesLeavesItInPlaceForTheNextGo()
+        Fresh()
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btn3_Click")
+        Dim lvl = Forms.lvl3
+        Raise(lvl, "lblStart_Click")
+        Dim enemyStart = lvl.picEnemy1.Location
+        Key(lvl, "Form1_KeyDown", Keys.Space)
+        Raise(lvl, "timBananaThrow_Tick")
+        lvl.picShot.Location = New Point(lvl.picEnemy1.Left + 10, lvl.picEnemy1.Top + 10)
+        Raise(lvl, "timGame_Tick")
+        Assert.True(lvl.timPepperExplode.Enabled)
+
+        lvl.picBanana.Location = lvl.picFinish2.Location
+        Answering(DialogResult.OK, Sub() Raise(lvl, "timGame_Tick"))
+        Assert.True(Forms.lvl4.Visible)
+        Assert.False(lvl.timPepperExplode.Enabled)
+        Assert.Equal(enemyStart, lvl.picEnemy1.Location)
+        Assert.Equal(10, lvl.picShot.Width)
+    End Sub
 End Class

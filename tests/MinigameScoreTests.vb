@@ -115,4 +115,25 @@ Public Class MinigameScoreTests
         Assert.Equal("3", lvl.lblHighScore.Text)
         Assert.Equal(3, Settings.highScoreMG3)
     End Sub
+
+    <Fact>
+    Public Sub SurvivalSlowPickupsNeverStopTheBanana()
+        Fresh()
+        Forms.fMap.Show()
+        Raise(Forms.fMap, "btnMG5_Click")
+        Dim lvl = Forms.lvlMG5
+        Raise(lvl, "lblStart_Click")
+        lvl.picEnemy1.Top = -100
+        lvl.picEnemy2.Top = -100
+        Dim boost = DirectCast(GetType(gravityBanana.lvlMG5).GetField("boost", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(lvl), PictureBox)
+        For i As Integer = 1 To 2
+            boost.BackColor = Color.Red
+            boost.Location = lvl.picBanana.Location
+            Raise(lvl, "timGame_Tick")
+        Next
+        Dim x = lvl.picBanana.Left
+        Key(lvl, "Form1_KeyDown", Keys.Right)
+        Raise(lvl, "timGame_Tick")
+        Assert.Equal(x + 1, lvl.picBanana.Left)
+    End Sub
 End Class
