@@ -58,9 +58,9 @@ Public Class fMenu
     ''' Stays False until Load runs. The designer sets Checked = True before that, and this flag
     ''' stops that change from overwriting the saved helpBoxes value.
     ''' </summary>
-    Dim dLoad As Boolean
+    Dim loaded As Boolean
     Private Sub fMenu_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        dLoad = True
+        loaded = True
         ' With autoMute on, music starts False so the first mute click starts playback.
         If My.Settings.autoMute = False Then
             My.Computer.Audio.Play(My.Resources.GBZMusic, AudioPlayMode.BackgroundLoop)
@@ -122,7 +122,7 @@ Public Class fMenu
     End Sub
 
     Private Sub ckbMessages_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckbMessages.CheckedChanged
-        If dLoad = True Then
+        If loaded = True Then
             My.Settings.helpBoxes = ckbMessages.Checked
         End If
     End Sub
