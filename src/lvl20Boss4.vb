@@ -360,12 +360,12 @@ Public Class lvl20Boss4
         If phase = 1 Then
             If timChangeAbility.Enabled = False Then
                 If ability = 0 Then
-                    Dim aa As Integer = 200
+                    Dim appleOffset As Integer = 200
                     For idx As Integer = 0 To 9
                         If apple(idx) IsNot Nothing Then apple(idx).Dispose()
                         apple(idx) = New PictureBox
                         With apple(idx)
-                            .Left = picBoss.Left + aa
+                            .Left = picBoss.Left + appleOffset
                             ' Apples start 200 to 335 pixels right of the boss, beyond the
                             ' 515-wide client area. They form a row at Top 301, which overlaps a
                             ' banana standing on the floor (Top 295 to 345) but not one on the
@@ -377,7 +377,7 @@ Public Class lvl20Boss4
 
                         End With
                         Me.Controls.Add(apple(idx))
-                        aa += 15
+                        appleOffset += 15
                     Next idx
                     picBoss.Image = My.Resources.pickBoss4Apple
                     ability = 1

@@ -306,21 +306,21 @@ Public Class lvlExtraBoss4
         If phase = 1 Then
             If timChangeAbility.Enabled = False Then
                 If ability = 0 Then
-                    Dim estX As Integer = 200
+                    Dim appleOffset As Integer = 200
                     For i As Integer = 0 To 9
                         If apple(i) IsNot Nothing Then apple(i).Dispose()
                         apple(i) = New PictureBox
                         With apple(i)
                             ' With the boss at 451, apples start at x 651, 666, ..., 786, beyond
                             ' the 515 px client width, and slide in at 4 px per tick.
-                            .Left = picBoss.Left + estX
+                            .Left = picBoss.Left + appleOffset
                             .Top = 301
                             .Image = My.Resources.pickAppleInTheAir
                             .Height = 10
                             .Width = 10
                         End With
                         Me.Controls.Add(apple(i))
-                        estX += 15
+                        appleOffset += 15
                     Next
                     picBoss.Image = My.Resources.pickBoss4Apple
                     ability = 1
