@@ -1,7 +1,7 @@
 Public Class upgradeShop
 
     Private Sub btnMoreSpeed_Click(sender As System.Object, e As System.EventArgs) Handles btnMoreSpeed.Click
-        'increases the speed of the planets by 1 
+        'increases the banana's speed by 1
         If My.Settings.speed < 4 Then
             My.Settings.speed += 1
             My.Settings.points -= 10
@@ -61,7 +61,7 @@ Public Class upgradeShop
 
     
     Private Sub btnMoreRange_Click(sender As System.Object, e As System.EventArgs) Handles btnMoreRange.Click
-        'increases the range of the planets acceleration by 5
+        'increases the pepper's range by 5
         My.Settings.range += 5
         My.Settings.points -= 10
         lblPoints.Text -= 10
